@@ -656,12 +656,12 @@ Public Class FormStage
         If Ansfllen = Answer(QNmbr - 1) Then      '該当問題の解答と比べ正解と判断した場合の処理
             GoodSound.Play()
             GoodSound.Dispose()
-            TxtHistory.SelectedText = Question(QNmbr - 1) & "=" & Ansfllen & Space(2) & "○" & ControlChars.CrLf
+            TxtHistory.AppendText(Question(QNmbr - 1) & "=" & Ansfllen & Space(2) & "○" & ControlChars.CrLf)
             CorrectAnsCount += 1
         Else                    '不正解の場合の処理
             BadSound.Play()
             BadSound.Dispose()
-            TxtHistory.SelectedText = Question(QNmbr - 1) & "=" & Ansfllen & Space(2) & "×" & ControlChars.CrLf
+            TxtHistory.AppendText(Question(QNmbr - 1) & "=" & Ansfllen & Space(2) & "×" & ControlChars.CrLf)
         End If
         If QNmbr = LastQuestionNmbr Then      '終了処理
             ' Integer division truncates the score, so 7 of 10 gives 70 and 2 of 3 gives 66. Only

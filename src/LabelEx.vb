@@ -38,10 +38,11 @@ Public Class LabelEx
                 '色が標準以外に設定されている時は色を塗りなおす
                 If Me._CustomBorderColor <> Color.FromArgb(171, 173, 179) Then
                     '枠線の色を変更して描画する
-                    Dim borderPen As New Pen(Me._CustomBorderColor)
-                    '枠線を描画する
-                    g.DrawRectangle(
-                        borderPen, 0, 0, Me.Width - 1, Me.Height - 1)
+                    Using borderPen As New Pen(Me._CustomBorderColor)
+                        '枠線を描画する
+                        g.DrawRectangle(
+                            borderPen, 0, 0, Me.Width - 1, Me.Height - 1)
+                    End Using
                 Else
                     '枠線を描画する
                     ControlPaint.DrawVisualStyleBorder(

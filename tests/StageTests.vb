@@ -81,8 +81,9 @@ Public Class StageTests
                        Assert.Null(Click(S.OnesPlaceAns, MouseButtons.Left))
                        S.BtnQuestion.PerformClick()
                        Type(S, "0")
+                       S.TxtHistory.Select(0, 3)
                        S.AcceptButton.PerformClick()
-                       Assert.Equal(List(S, "Question")(1) & "=0  ×", Lines(S)(1))
+                       Assert.Equal({List(S, "Question")(0) & "=" & List(S, "Answer")(0) & "  ○", List(S, "Question")(1) & "=0  ×"}, Lines(S))
                    End Sub)
     End Sub
 
