@@ -61,14 +61,10 @@ Public Class FormStage
         ' Handlers are attached here only, once per form instance. Attaching again on each
         ' question would make one click run the handler several times. Notes get their handler
         ' when they are created.
-        Dim MyLablecontroles As New List(Of LabelEx)
         For Each n As Control In Me.Controls
             If TypeOf n Is LabelEx Then
-                MyLablecontroles.Add(DirectCast(n, LabelEx))
+                AddHandler n.MouseClick, AddressOf LblMouseClick
             End If
-        Next
-        For Each Lbl As LabelEx In MyLablecontroles
-            AddHandler Lbl.MouseClick, AddressOf LblMouseClick
         Next
         QNmbr = 1                               '問題の初期化
         CorrectAnsCount = 0                     '正解数の初期化
@@ -83,9 +79,8 @@ Public Class FormStage
         BtnJudge.Enabled = False        '答わせボタンのエネーブルはFalse
         For Each n As Control In Me.Controls
             If TypeOf n Is LabelEx Then
-                Dim C As LabelEx = DirectCast(n, LabelEx)
-                If C IsNot LblExSign Then
-                    C.Text = ""
+                If n IsNot LblExSign Then
+                    n.Text = ""
                 End If
             End If
         Next
@@ -184,16 +179,10 @@ Public Class FormStage
         BtnQuestion.Location = New Point(OffSetX, OffSetY)
         BtnJudge.Location = New Point(BtnQuestion.Location.X + BtnQuestion.Width + 20, BtnQuestion.Location.Y)
         '--------------▼ 問題を表示させるラベルのクリア-------------
-        Dim FlndLblls As New List(Of LabelEx)
-        For Each Fn As Control In Me.Controls
-            If TypeOf Fn Is LabelEx Then
-                FlndLblls.Add(DirectCast(Fn, LabelEx))
-            End If
-        Next
-        For Each ClrLabel As LabelEx In FlndLblls
+        For Each ClrLabel As Control In Me.Controls
             ' This clears by text, so any label showing "×" keeps it. Reset clears by reference
             ' and spares only LblExSign.
-            If ClrLabel.Text <> "×" Then        '× ラベルの場合は "" でなくてもとの記号を残す
+            If TypeOf ClrLabel Is LabelEx AndAlso ClrLabel.Text <> "×" Then        '× ラベルの場合は "" でなくてもとの記号を残す
                 ClrLabel.Text = ""
             End If
         Next
@@ -464,7 +453,7 @@ Public Class FormStage
         If PermitFSK = False Then Exit Sub
 
         Dim MTmp As LabelEx = DirectCast(sender, LabelEx)
-        Dim MClkLbl As New LabelEx
+        Dim MClkLbl As LabelEx
 
         ' A transparent background is what marks a carry note. The note is disposed and its parent
         ' label becomes the target. A top-level label must never be made Transparent, because its
@@ -538,17 +527,13 @@ Public Class FormStage
 
         For Each n As Control In Me.Controls
             If TypeOf n Is LabelEx Then
-                Dim C As LabelEx = DirectCast(n, LabelEx)
-                If C IsNot LblExSign Then                   '掛け算の記号以外のLabelの場合
-                    C.Text = ""
-                    C.BackColor = SystemColors.Window
+                If n IsNot LblExSign Then                   '掛け算の記号以外のLabelの場合
+                    n.Text = ""
+                    n.BackColor = SystemColors.Window
                 End If
             End If
-            ' Right-click notes are the only children expected here. Any child that is not a
-            ' LabelEx would make the DirectCast throw.
             For Each SubLbl As Control In n.Controls        '右クリックで生成した子ラベルを開放する
-                Dim C As LabelEx = DirectCast(SubLbl, LabelEx)
-                C.Dispose()
+                SubLbl.Dispose()
             Next
         Next
         LblProgress.Text = QNmbr.ToString & " 問目"
@@ -636,32 +621,32 @@ Public Class FormStage
         Dim GoodSound As New System.Media.SoundPlayer(Application.StartupPath & "\Parts\good.wav")
         Dim BadSound As New System.Media.SoundPlayer(Application.StartupPath & "\Parts\bad.wav")
 
-        Dim Ansfllen As String = ""             'Ansfllenにユーザーの解答を格納
+        Dim UserAnswer As String = ""             'UserAnswerにユーザーの解答を格納
         'ステージに応じて解答の作成
         Select Case NowStage
             Case 1, 2
-                Ansfllen = TensPlaceAns.Text & OnesPlaceAns.Text
+                UserAnswer = TensPlaceAns.Text & OnesPlaceAns.Text
             Case 3, 4, 5, 6
-                Ansfllen = HundredsPlaceAns.Text & TensPlaceAns.Text & OnesPlaceAns.Text
+                UserAnswer = HundredsPlaceAns.Text & TensPlaceAns.Text & OnesPlaceAns.Text
             Case 7
-                Ansfllen = ThousandsPlaceAns.Text & HundredsPlaceAns.Text & TensPlaceAns.Text & OnesPlaceAns.Text
+                UserAnswer = ThousandsPlaceAns.Text & HundredsPlaceAns.Text & TensPlaceAns.Text & OnesPlaceAns.Text
             Case 8, 9, 10
-                Ansfllen = HundredsPlaceAns.Text & TensPlaceAns.Text & OnesPlaceAns.Text
+                UserAnswer = HundredsPlaceAns.Text & TensPlaceAns.Text & OnesPlaceAns.Text
             Case 11, 12
-                Ansfllen = ThousandsPlaceAns.Text & HundredsPlaceAns.Text & TensPlaceAns.Text & OnesPlaceAns.Text
+                UserAnswer = ThousandsPlaceAns.Text & HundredsPlaceAns.Text & TensPlaceAns.Text & OnesPlaceAns.Text
         End Select
         ' The comparison is on text: empty answer boxes add nothing and digits are joined left to
         ' right. For example, TensPlaceAns "5" and OnesPlaceAns "6" give "56". The result must
         ' match Answer exactly as stored.
-        If Ansfllen = Answer(QNmbr - 1) Then      '該当問題の解答と比べ正解と判断した場合の処理
+        If UserAnswer = Answer(QNmbr - 1) Then      '該当問題の解答と比べ正解と判断した場合の処理
             GoodSound.Play()
             GoodSound.Dispose()
-            TxtHistory.AppendText(Question(QNmbr - 1) & "=" & Ansfllen & Space(2) & "○" & ControlChars.CrLf)
+            TxtHistory.AppendText(Question(QNmbr - 1) & "=" & UserAnswer & Space(2) & "○" & ControlChars.CrLf)
             CorrectAnsCount += 1
         Else                    '不正解の場合の処理
             BadSound.Play()
             BadSound.Dispose()
-            TxtHistory.AppendText(Question(QNmbr - 1) & "=" & Ansfllen & Space(2) & "×" & ControlChars.CrLf)
+            TxtHistory.AppendText(Question(QNmbr - 1) & "=" & UserAnswer & Space(2) & "×" & ControlChars.CrLf)
         End If
         If QNmbr = LastQuestionNmbr Then      '終了処理
             ' Integer division truncates the score, so 7 of 10 gives 70 and 2 of 3 gives 66. Only

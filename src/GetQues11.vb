@@ -75,8 +75,8 @@ Public Class GetQues11
             Next
         Next
         GetQuestionAndAnswer(DmyList, 2)
-        Dim dmy As New Random
-        Dim n As Integer = dmy.Next(0, Me.Question.Count)
+        Dim r As New Random
+        Dim n As Integer = r.Next(0, Me.Question.Count)
         ' The same index is removed from both lists so that questions and answers stay paired.
         Me.Question.RemoveAt(n)
         Me.Answer.RemoveAt(n)
